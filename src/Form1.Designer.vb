@@ -129,7 +129,7 @@ Partial Class Form1
         '_TB_Ext
         '
         Me._TB_Ext.Location = New System.Drawing.Point(502, 27)
-        Me._TB_Ext.MaxLength = 1
+        Me._TB_Ext.MaxLength = 4
         Me._TB_Ext.Name = "_TB_Ext"
         Me._TB_Ext.Size = New System.Drawing.Size(29, 19)
         Me._TB_Ext.TabIndex = 8

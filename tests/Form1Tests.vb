@@ -12,6 +12,14 @@ Public Class Form1Tests
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
     End Sub
 
+    ' Sends each character as a WM_CHAR message, as typing does.
+    Private Shared Sub TypeKeys(ByVal c As Control, ByVal text As String)
+        Dim wndProc As Reflection.MethodInfo = c.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each ch As Char In text
+            wndProc.Invoke(c, New Object() {Message.Create(c.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)})
+        Next
+    End Sub
+
     ' Writes memo.txt in code page 932, lists its folder with a double-click and selects it.
     Private Shared Function ReadyForm(ByVal lines() As String, ByVal dst As String) As Form1
         Dim src As String = NewDir()
@@ -47,6 +55,12 @@ Public Class Form1Tests
             f._TB_Src.Text = src
             DoubleClick(f._TB_Src)
             Assert.Equal(New Object() {"メモ.txt"}, f._LB_Files.Items.Cast(Of Object)().ToArray())
+
+            ' The extension box takes a typed extension of more than one character.
+            f._TB_Ext.Text = ""
+            TypeKeys(f._TB_Ext, "csv")
+            DoubleClick(f._TB_Src)
+            Assert.Equal(New Object() {"other.csv"}, f._LB_Files.Items.Cast(Of Object)().ToArray())
 
             f._TB_Src.Text = Path.Combine(src, "missing")
             DoubleClick(f._TB_Src)
