@@ -289,6 +289,7 @@ Partial Public Class Form1
         Dim _CutCount As Integer
         Dim _FileNum As Integer
         Dim _StrText As String
+        Dim _RawText As String
         Dim _OutStr As String
         Dim _InFile As String
 
@@ -304,9 +305,10 @@ Partial Public Class Form1
                 ' Input and output both use code page 932.
                 Using sr As New StreamReader(_SrcDir & "\" & _InFile, System.Text.Encoding.GetEncoding(932))
                     While sr.Peek() >= 0
-                        ' Trimming makes whitespace-only lines count as blank and lets a
-                        ' marker with spaces around it still match.
-                        _StrText = Trim(sr.ReadLine)
+                        ' The trimmed copy makes whitespace-only lines count as blank and lets
+                        ' a marker with spaces around it still match; other lines are kept as read.
+                        _RawText = sr.ReadLine
+                        _StrText = Trim(_RawText)
 
                         ' In line-break mode _CutTxt is vbCrLf, which a line from ReadLine
                         ' never equals, so only empty lines count there.
@@ -322,10 +324,6 @@ Partial Public Class Form1
                                                     _FileNum.ToString(_FmtStr) & _
                                                     System.IO.Path.GetExtension(_InFile)
 
-                                ' Every line is stored as vbCrLf & text, so a part starts with
-                                ' a 2-character line break that is removed here.
-                                If _OutStr.Length > 2 Then _OutStr = _OutStr.Substring(2)
-
                                 If _RB_NL.Checked Then
                                     ' Each of the first _CutLen-1 blank lines was added as
                                     ' vbCrLf plus an empty string, 2 characters each; the
@@ -339,6 +337,10 @@ Partial Public Class Form1
                                     ' characters.
                                     _OutStr = _OutStr.Substring(0, _OutStr.Length - (_CutLen - 1) * 3)
                                 End If
+
+                                ' Every line is stored as vbCrLf & text, so a part starts with
+                                ' a 2-character line break that is removed here.
+                                If _OutStr.Length >= 2 Then _OutStr = _OutStr.Substring(2)
 
                                 ' Opened in append mode, so an existing file of the same name
                                 ' gets this part added to its end.
@@ -355,7 +357,7 @@ Partial Public Class Form1
                             ' Any other line ends the run, so only consecutive cut lines lead
                             ' to a split.
                             _CutCount = 0
-                            _OutStr = _OutStr & vbCrLf & _StrText
+                            _OutStr = _OutStr & vbCrLf & _RawText
                         End If
                     End While
                 End Using
@@ -368,8 +370,6 @@ Partial Public Class Form1
                                         _FileNum.ToString(_FmtStr) & _
                                         System.IO.Path.GetExtension(_InFile)
 
-                    If _OutStr.Length > 2 Then _OutStr = _OutStr.Substring(2)
-
                     If _RB_NL.Checked Then
                         ' At end of file _CutCount holds a trailing run shorter than _CutLen;
                         ' those blank lines are dropped the same way, 2 characters each.
@@ -378,6 +378,8 @@ Partial Public Class Form1
                         ' Trailing marker lines are dropped at 3 characters each, as above.
                         _OutStr = _OutStr.Substring(0, _OutStr.Length - _CutCount * 3)
                     End If
+
+                    If _OutStr.Length >= 2 Then _OutStr = _OutStr.Substring(2)
 
                     Using sw2 As New StreamWriter(_DstFile, True, System.Text.Encoding.GetEncoding(932))
                         sw2.WriteLine(_OutStr)

@@ -81,6 +81,15 @@ Public Class Form1Tests
             f._B_Str.PerformClick()
             Assert.Equal("一行目" & Environment.NewLine & "一行目" & Environment.NewLine, Part(dst, "memo_001.txt"))
         End Using
+
+        ' A run at the start and a longer run at the end each leave an empty part; indentation stays.
+        dst = NewDir()
+        Using f As Form1 = ReadyForm(New String() {"", "", "", "  字下げ", "", "", "", "", ""}, dst)
+            f._B_Str.PerformClick()
+            Assert.Equal(Environment.NewLine, Part(dst, "memo_001.txt"))
+            Assert.Equal("  字下げ" & Environment.NewLine, Part(dst, "memo_002.txt"))
+            Assert.Equal(Environment.NewLine, Part(dst, "memo_003.txt"))
+        End Using
     End Sub
 
     <Fact>
