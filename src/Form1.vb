@@ -34,7 +34,7 @@ Partial Public Class Form1
             Dim _VerStr As String
 
             _VerStr = "BelvaraSplitter Ver " & System.Reflection.Assembly.GetExecutingAssembly().GetName.Version.ToString()
-            _VerStr = _VerStr.Substring(0, _VerStr.Length - 2)
+            _VerStr = _VerStr.Substring(0, _VerStr.LastIndexOf("."))
 
             Me.Text = _VerStr
 
