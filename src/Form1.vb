@@ -261,7 +261,6 @@ Partial Public Class Form1
 
         Dim i As Integer
         Dim _Files() As String
-        Dim _FileStr As String
 
         Try
             _LB_Files.Items.Clear()
@@ -273,8 +272,7 @@ Partial Public Class Form1
 
             _Files = Directory.GetFiles(_SrcDir, "*." & _SrcExt.ToLower)
             For i = 0 To _Files.Length - 1
-                _FileStr = _Files(i)
-                _LB_Files.Items.Add(Path.GetFileName(_FileStr))
+                _LB_Files.Items.Add(Path.GetFileName(_Files(i)))
             Next
 
         Catch ex As Exception
