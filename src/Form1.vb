@@ -283,7 +283,6 @@ Partial Public Class Form1
 
     Private Sub _OutFile()
 
-        Dim _FileCount As Integer
         Dim _CutCount As Integer
         Dim _FileNum As Integer
         Dim _StrText As String
@@ -295,7 +294,6 @@ Partial Public Class Form1
             For Each _InFile In _LB_Files.SelectedItems
                 ' Counters and the buffer restart for each input file, so numbering starts
                 ' again at 1.
-                _FileCount = 0
                 _CutCount = 0
                 _FileNum = 0
                 _OutStr = ""
